@@ -89,12 +89,13 @@ Public Class FormMain
                         If Me.同名ファイル上書きCheckBox.Checked = False Then
                             ' 同名ファイル上書き不可
                             Dim msg2 As String = "取込先に同名のファイルが存在します。このファイルはスキップします。" + vbCrLf + srcFileInfo.FullName
-                            ' OK skips only this file; Cancel ends the whole import, leaving files
-                            ' already copied (and originals already deleted) as they are and the
-                            ' list not reloaded.
+                            ' OK skips only this file; Cancel reloads the list and ends the whole
+                            ' import, leaving files already copied (and originals already deleted)
+                            ' as they are.
                             If MessageBox.Show(msg2, Application.ProductName, MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
                                 Continue For
                             Else
+                                取込元決定()
                                 Exit Sub
                             End If
                         End If
@@ -258,13 +259,13 @@ Public Class FormMain
     ''' </summary>
     Private Function プログレスバー開始()
         ToolStripProgressBar1.Visible = True
-        ToolStripProgressBar1.Maximum = Me.取込元ListView.Items.Count - 1
+        ToolStripProgressBar1.Maximum = Me.取込元ListView.Items.Count
         Return False
     End Function
 
     Private Function プログレスバーインクリメント(ByVal msg As String)
         ToolStripProgressBar1.Increment(1)
-        ToolStripStatusLabel1.Text = String.Format("{0}/{1} {2}", ToolStripProgressBar1.Value + 1, ToolStripProgressBar1.Maximum + 1, msg)
+        ToolStripStatusLabel1.Text = String.Format("{0}/{1} {2}", ToolStripProgressBar1.Value, ToolStripProgressBar1.Maximum, msg)
         StatusStrip1.Refresh()
         Return False
     End Function
