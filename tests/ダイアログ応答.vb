@@ -19,12 +19,13 @@ Friend Module ダイアログ応答
             Sub()
                 ' 閉じると OpenForms が変わるので写してから回す
                 For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                    If f.Modal AndAlso Not 答えたもの.Contains(f) AndAlso 答えたもの.Count < 答え.Length Then
+                    If f.Modal AndAlso Not 答えたもの.Contains(f) Then
                         ' Mono のメッセージボックスは本文を msgbox_text に持つ
                         Dim 本文 = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         メッセージ.Add(If(本文 Is Nothing, f.Text, CStr(本文.GetValue(f))))
                         答えたもの.Add(f)
-                        答え(答えたもの.Count - 1)(f)
+                        ' 思わぬダイアログはキャンセルで閉じ、テストを止めない
+                        If 答えたもの.Count <= 答え.Length Then 答え(答えたもの.Count - 1)(f) Else キャンセル(f)
                     End If
                 Next
             End Sub
