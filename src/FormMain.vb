@@ -60,6 +60,11 @@ Public Class FormMain
         Try
             Me.Cursor = Cursors.WaitCursor
 
+            ' 取込先が未決定なら決定する (できなければ知らせて終わる)
+            If Me.取込先TreeView.Nodes("root") Is Nothing AndAlso 取込先決定() = False Then
+                Exit Sub
+            End If
+
             Dim msg As String = "取り込みを開始します。よろしいですか？"
             If MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                 Exit Sub

@@ -158,7 +158,10 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub 取込開始_空の取込元は何もせず完了する()
+    Public Sub 取込開始_取込先が未決定なら指定を求め空の取込元は何もせず完了する()
+        Dim 未決定 = 開く()
+        Assert.Equal({"取込先のフォルダを指定してください。"}, 答えながら(AddressOf 未決定.取込開始Button.PerformClick, OK))
+
         Dim f = 両方決定した画面()
         Assert.Equal({開始確認, 完了}, 答えながら(AddressOf f.取込開始Button.PerformClick, はい, OK))
         Assert.Empty(Directory.GetFileSystemEntries(取込先))
