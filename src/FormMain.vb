@@ -30,7 +30,7 @@ Public Class FormMain
         設定クリアButton.Visible = False
     End Sub
 
-    Private Sub 対象フォルダ参照Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 取込元フォルダ参照Button.Click
+    Private Sub 取込元フォルダ参照Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 取込元フォルダ参照Button.Click
         Try
             Dim fb As New FolderBrowserDialog
             fb.SelectedPath = 取込元フォルダTextBox.Text
@@ -45,7 +45,7 @@ Public Class FormMain
         End Try
     End Sub
 
-    Private Sub 転送元決定Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取込元決定Button.Click
+    Private Sub 取込元決定Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取込元決定Button.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             取込元決定()
@@ -132,7 +132,7 @@ Public Class FormMain
         End Try
     End Sub
 
-    Private Sub ファイル出力先参照Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 取込先参照Button.Click
+    Private Sub 取込先参照Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 取込先参照Button.Click
         Try
             Dim fb As New FolderBrowserDialog
             fb.SelectedPath = 取込先フォルダTextBox.Text
